@@ -1,0 +1,73 @@
+Partial Module Code_I2C
+    ''' <summary>
+    ''' This builds the I2C_GenerateSTOP options. The generator reads RadioBtn1 and ComboBox1 as
+    ''' this call leaves them.
+    ''' </summary>
+    Sub Layout_I2C_GenerateSTOP()
+        Name = New Label
+        Name.Text = "void  I2C_GenerateSTOP (I2C_TypeDef *I2Cx, FunctionalState NewState) " & vbCrLf & vbCrLf & _
+        "描述：产生I2Cx传输STOP条件"
+        Name.Location = New System.Drawing.Point(10, 10)
+        Name.Size = New System.Drawing.Size(530, 80)
+        MainForm.Panel1.Controls.Add(Name)
+
+        Group1 = New GroupBox
+        Group1.Location = New System.Drawing.Point(10, 90)
+        Group1.Size = New System.Drawing.Size(270, 50)
+        Group1.Text = "参数1：选择I2C"
+        MainForm.Panel1.Controls.Add(Group1)
+
+        RadioBtn1 = New RadioButton()
+        RadioBtn1.Checked = True
+        RadioBtn1.Text = "I2C1"
+        RadioBtn1.Location = New System.Drawing.Point(6, 20)
+        RadioBtn2 = New RadioButton()
+        RadioBtn2.Text = "I2C2"
+        RadioBtn2.Location = New System.Drawing.Point(150, 20)
+
+        Group1.Controls.Add(RadioBtn1)
+        Group1.Controls.Add(RadioBtn2)
+
+        Group2 = New GroupBox
+        Group2.Location = New System.Drawing.Point(10, 150)
+        Group2.Size = New System.Drawing.Size(270, 50)
+        Group2.Text = "参数2：STOP条件的新状态"
+        MainForm.Panel1.Controls.Add(Group2)
+
+        ComboBox1 = New ComboBox
+        ComboBox1.Items.Add("使能(ENABLE)")
+        ComboBox1.Items.Add("失能(DISABLE)")
+        ComboBox1.Location = New System.Drawing.Point(6, 20)
+        ComboBox1.Size = New System.Drawing.Size(258, 50)
+        ' ENABLE comes first, because only index 0 produces ENABLE.
+        ComboBox1.SelectedIndex = 0
+        ComboBox1.BackColor = Select_Layout.My_Color
+        Group2.Controls.Add(ComboBox1)
+
+        Return_Text = New Label
+        Return_Text.Text = "返回值：无"
+        Return_Text.Location = New System.Drawing.Point(10, 300)
+        Return_Text.AutoSize = True
+        MainForm.Panel1.Controls.Add(Return_Text)
+    End Sub
+
+    ''' <summary>
+    ''' With the defaults this produces I2C_GenerateSTOP(I2C1,ENABLE);//产生I2Cx传输STOP条件.
+    ''' </summary>
+    Sub Creat_I2C_GenerateSTOP()
+        Dim Code As String = "I2C_GenerateSTOP("
+        If RadioBtn1.Checked = True Then
+            Code = Code + "I2C1,"
+        Else
+            Code = Code + "I2C2,"
+        End If
+        If ComboBox1.SelectedIndex = 0 Then
+            Code = Code + "ENABLE);"
+        Else
+            Code = Code + "DISABLE);"
+        End If
+        Code = Code + "//产生I2Cx传输STOP条件" + vbCrLf
+        ' The snippet is appended to the existing output instead of replacing it.
+        MainForm.TextBox1.Text = MainForm.TextBox1.Text & Code & vbCrLf
+    End Sub
+End Module
