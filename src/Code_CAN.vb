@@ -55,6 +55,7 @@ Module Code_CAN
     Dim TextBox4 As New TextBox()
     Dim TextBox5 As New TextBox()
     Dim TextBox6 As New TextBox()
+    Dim DO_N As String = vbCrLf
     '===================CAN_CancelTransmit() 取消一个传输请求=================
     Public Sub Layout_CAN_CancelTransmit()
         Name = New Label

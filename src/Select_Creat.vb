@@ -1051,7 +1051,7 @@ Module Select_Creat
             Case "TIM_GetCapture3"
                 Code_TIM.Creat_TIM_GetCapture3()
 
-            Case "TIM_GetCapture4 "
+            Case "TIM_GetCapture4"
                 Code_TIM.Creat_TIM_GetCapture4()
 
             Case "TIM_GetCounter"
