@@ -105,7 +105,7 @@ Module Code_BKP
         Dim Line As String
         '****************************************************************************
         Line = "BKP_DeInit();" '配合参数设定
-        Line += "//清除侵侵入检测中断的待处理位" & vbCrLf
+        Line += "//将外设BKP的全部寄存器重设为缺省值" & vbCrLf
         MainForm.TextBox1.Text += Line & vbCrLf
     End Sub
 

@@ -413,7 +413,7 @@ Module Code_PWR
         ' constant.
         text = text & "PWR_PVDLevel_2V" & ComboBox1.SelectedIndex + 2 & ");"
 
-        text = text & "//检查指定PWR标志位设置与否" & vbCrLf
+        text = text & "//设置PVD的探测电压阈值" & vbCrLf
 
         MainForm.TextBox1.Text = MainForm.TextBox1.Text & text & vbCrLf
     End Sub

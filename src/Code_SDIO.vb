@@ -1544,7 +1544,7 @@ Module Code_SDIO
         Dim r As String
         r = "SDIO_StopSDIOReadWait("
         r = r + ComboBox_Name.Text + ");"
-        r = r + "//Starts the SD I/O Read Wait operation. " & vbCrLf
+        r = r + "//Stops the SD I/O Read Wait operation. " & vbCrLf
         MainForm.TextBox1.Text = MainForm.TextBox1.Text & r & vbCrLf
     End Sub
 #End Region
