@@ -138,7 +138,7 @@ Module Code_ADC
             Case 1
                 textbuf = textbuf & "ADC_AnalogWatchdog_SingleInjecEnable);"
             Case 2
-                textbuf = textbuf & "ADC_AnalogWatchdog_SingleRegorInjecEnable);"
+                textbuf = textbuf & "ADC_AnalogWatchdog_SingleRegOrInjecEnable);"
             Case 3
                 textbuf = textbuf & "ADC_AnalogWatchdog_AllRegEnable);"
             Case 4
