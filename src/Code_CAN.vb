@@ -1915,12 +1915,21 @@ Module Code_CAN
         ' always agree with the emitted DLC.
         Code_Text = Code_Text & DO_N & "TxMessage.DLC = " & TextBox3.Text & ";" & "//数据传输长度"
         ' All eight Data rows are always written. Rows at or past the DLC appear only as comments.
+        Dim Dlc As Double = 0
+        Dim DlcText As String = TextBox3.Text.Trim()
+        If DlcText.StartsWith("0x", StringComparison.OrdinalIgnoreCase) OrElse DlcText.StartsWith("&H", StringComparison.OrdinalIgnoreCase) Then
+            Dim HexDlc As Integer
+            If Integer.TryParse(DlcText.Substring(2), Globalization.NumberStyles.HexNumber, Globalization.CultureInfo.InvariantCulture, HexDlc) Then Dlc = HexDlc
+        Else
+            Double.TryParse(DlcText, Dlc)
+        End If
         For I As Byte = 0 To 7
             ' The DLC text is converted to a number for this comparison. Rows below it become live
             ' assignments and the rest stay as commented lines: with "2", Data[0] and Data[1] are
             ' live and Data[2] to Data[7] are commented. "0" comments all eight, 8 or more keeps
-            ' all eight live, and text that is not numeric raises an exception here.
-            If I < TextBox3.Text Then
+            ' all eight live, hex such as "0x2" is read as hex, and text that is not numeric
+            ' counts as 0.
+            If I < Dlc Then
                 Code_Text = Code_Text & DO_N & "TxMessage.Data[" & I & "] = 0x00;" & "//待传输的数据" & I
             Else
                 Code_Text = Code_Text & DO_N & "//TxMessage.Data[" & I & "] = 0x00;" & "//未使用"
