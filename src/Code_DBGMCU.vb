@@ -76,7 +76,7 @@ Module Code_DBGMCU
         Group2 = New GroupBox
         Group2.Location = New System.Drawing.Point(10, 150)
         Group2.Size() = New System.Drawing.Size(270, 50)
-        Group2.Text = "参数1：新状态"
+        Group2.Text = "参数2：新状态"
         MainForm.Panel1.Controls.Add(Group2)
         ComboBox2 = New ComboBox
         ComboBox2.Items.Add("使能")
