@@ -665,7 +665,7 @@ Module Code_FLASH
         ' TextBox1 holds the address and TextBox2 the data. Creat_FLASH_ProgramHalfWord reads them
         ' in that order.
         TextBox1 = New TextBox
-        TextBox1.Text = "0x80000004"
+        TextBox1.Text = "0x08000004"
         TextBox1.Location = New Point(6, 20)
         TextBox1.Width = 100
         TextBox1.BackColor = My_Color
