@@ -297,10 +297,10 @@ Module Code_SPI_I2S
         String1 = String1 + ComboBox2.Text + ";"
         ' The standard line has no trailing comment. This line break ends it directly before the
         ' data-format field.
-        String1 = String1 + Chr(13) + Chr(10) + "I2S_InitStructure.I2S_Data_Format = "
+        String1 = String1 + Chr(13) + Chr(10) + "I2S_InitStructure.I2S_DataFormat = "
         String1 = String1 + ComboBox3.Text + ";"
         String1 = String1 + "//数据格式" + Chr(13) + Chr(10)
-        String1 = String1 + "I2S_InitStructure.I2S_MCLK_Output = "
+        String1 = String1 + "I2S_InitStructure.I2S_MCLKOutput = "
         ' Index 0 is the MCLK enable item.
         Select Case ComboBox4.SelectedIndex
             Case 0
@@ -313,12 +313,12 @@ Module Code_SPI_I2S
         ' The trailing comment takes the visible text of the MCLK choice, so it reads as the
         ' Chinese enable or disable label.
         String1 = String1 + "//" + ComboBox4.Text + Chr(13) + Chr(10)
-        String1 = String1 + "I2S_InitStructure.I2S_Audio_Frequency = "
+        String1 = String1 + "I2S_InitStructure.I2S_AudioFreq = "
         ' The frequency is taken from the visible text, so it inherits the exact spelling of the
         ' list entries.
         String1 = String1 + ComboBox5.Text + ";"
         String1 = String1 + "//频率" + Chr(13) + Chr(10)
-        String1 = String1 + "I2S_InitStructure.I2S_Clock_Polarity = "
+        String1 = String1 + "I2S_InitStructure.I2S_CPOL = "
         ' The polarity cases append their own comment text, so no separate combo-text comment
         ' follows this field.
         Select Case ComboBox6.SelectedIndex
