@@ -178,8 +178,6 @@ Partial Module Code_TIM
         ComboBox1 = New ComboBox()
         ComboBox1.Items.Add("TIM通道1")
         ComboBox1.Items.Add("TIM通道2")
-        ComboBox1.Items.Add("TIM通道3")
-        ComboBox1.Items.Add("TIM通道4")
         ComboBox1.Location = New Point(80, 20)
         ComboBox1.Size = New Size(100, 20)
         ComboBox1.SelectedIndex = 0
@@ -266,13 +264,11 @@ Partial Module Code_TIM
         ' TIM_PWMIConfig call built below.
         Dim text As String = "TIM_ICInitTypeDef TIM_ICInitStructure;" & vbCrLf & "TIM_ICInitStructure.TIM_Channel = "
 
-        ' Indices 0 to 3 match the four channel items in Layout_TIM_PWMIConfig, so item order
+        ' Indices 0 and 1 match the two channel items in Layout_TIM_PWMIConfig, so item order
         ' there fixes which TIM_Channel constant is written.
         Select Case ComboBox1.SelectedIndex
             Case 0 : text += "TIM_Channel_1;"
             Case 1 : text += "TIM_Channel_2;"
-            Case 2 : text += "TIM_Channel_3;"
-            Case 3 : text += "TIM_Channel_4;"
             Case Else : text = "bug"
         End Select
 
