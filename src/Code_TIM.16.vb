@@ -82,7 +82,7 @@ Partial Module Code_TIM
 
         Return_Text = New Label
         Return_Text.Text = "返回值：无"
-        Return_Text.Location = New Point(10, 300)
+        Return_Text.Location = New Point(10, 330)
         Return_Text.AutoSize = True
         MainForm.Panel1.Controls.Add(Return_Text)
 
@@ -254,8 +254,8 @@ Partial Module Code_TIM
     End Sub
 
     ''' <summary>
-    ''' With the defaults this appends "TIM_UpdateRequestConfig(TIM1, TIM_UpdateSource_Regular);".
-    ''' Index 0 writes Regular, and any other index writes Global.
+    ''' With the defaults this appends "TIM_UpdateRequestConfig(TIM1, TIM_UpdateSource_Global);".
+    ''' Index 0 writes Global, and any other index writes Regular.
     ''' </summary>
     Sub Creat_TIM_UpdateRequestConfig()
         Dim str As String
@@ -264,9 +264,9 @@ Partial Module Code_TIM
         str = str & ComboBox_Name.Text & ", "
 
         If ComboBox1.SelectedIndex = 0 Then
-            str &= "TIM_UpdateSource_Regular);"
-        Else
             str &= "TIM_UpdateSource_Global);"
+        Else
+            str &= "TIM_UpdateSource_Regular);"
         End If
 
         str &= "//设置TIMx更新请求源" & vbCrLf
