@@ -192,7 +192,7 @@ Partial Module Code_TIM
 
         Return_Text = New Label
         Return_Text.Text = "返回值：无"
-        Return_Text.Location = New Point(10, 300)
+        Return_Text.Location = New Point(10, 330)
         Return_Text.AutoSize = True
         MainForm.Panel1.Controls.Add(Return_Text)
     End Sub
@@ -309,7 +309,7 @@ Partial Module Code_TIM
 
         Return_Text = New Label
         Return_Text.Text = "返回值：无"
-        Return_Text.Location = New Point(10, 300)
+        Return_Text.Location = New Point(10, 330)
         Return_Text.AutoSize = True
         MainForm.Panel1.Controls.Add(Return_Text)
     End Sub
@@ -419,7 +419,7 @@ Partial Module Code_TIM
 
         Return_Text = New Label
         Return_Text.Text = "返回值：无"
-        Return_Text.Location = New Point(10, 300)
+        Return_Text.Location = New Point(10, 330)
         Return_Text.AutoSize = True
         MainForm.Panel1.Controls.Add(Return_Text)
     End Sub
