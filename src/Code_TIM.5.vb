@@ -80,7 +80,7 @@ Partial Module Code_TIM
         '==================================================
         Return_Text = New Label
         Return_Text.Text = "返回值：无"
-        Return_Text.Location = New Point(10, 300)
+        Return_Text.Location = New Point(10, 330)
         Return_Text.AutoSize = True
         MainForm.Panel1.Controls.Add(Return_Text)
     End Sub
