@@ -2068,7 +2068,7 @@ Module Code_ADC
 
         Return_Text = New Label()
         Return_Text.Text = "返回值：无"
-        Return_Text.Location = New Point(10, 300)
+        Return_Text.Location = New Point(10, 330)
         MainForm.Panel1.Controls.Add(Return_Text)
     End Sub
 
@@ -2439,7 +2439,7 @@ Module Code_ADC
 
         Return_Text = New Label()
         Return_Text.Text = "返回值：无"
-        Return_Text.Location = New Point(10, 300)
+        Return_Text.Location = New Point(10, 330)
         MainForm.Panel1.Controls.Add(Return_Text)
     End Sub
 
