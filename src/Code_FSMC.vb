@@ -581,7 +581,7 @@ Module Code_FSMC
         Group3 = New GroupBox
         Group3.Location = New Point(10, 210)
         Group3.Size = New Size(270, 50)
-        Group3.Text = "参数2：new state"
+        Group3.Text = "参数3：new state"
         MainForm.Panel1.Controls.Add(Group3)
         ComboBox2 = New ComboBox
         ComboBox2.Items.Add("ENABLE")

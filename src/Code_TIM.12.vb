@@ -84,7 +84,7 @@ Partial Module Code_TIM
         Group3 = New GroupBox()
         Group3.Location = New Point(10, 210)
         Group3.Size = New Size(270, 50)
-        Group3.Text = "参数2：预分频重载模式"
+        Group3.Text = "参数3：预分频重载模式"
         MainForm.Panel1.Controls.Add(Group3)
 
         ComboBox2 = New ComboBox()

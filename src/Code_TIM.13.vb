@@ -196,7 +196,7 @@ Partial Module Code_TIM
         Group3 = New GroupBox                 '参数3
         Group3.Location = New Point(10, 210)
         Group3.Size = New System.Drawing.Size(270, 50)
-        Group3.Text = "参数2：输出比较模式"
+        Group3.Text = "参数3：输出比较模式"
         MainForm.Panel1.Controls.Add(Group3)
         ComboBox2 = New ComboBox
         ' The items are the C constant names themselves, because Creat_TIM_SelectOCxM copies

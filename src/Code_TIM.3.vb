@@ -357,7 +357,7 @@ Partial Module Code_TIM
         Group3 = New GroupBox
         Group3.Location = New Point(10, 210)
         Group3.Size = New Size(270, 50)
-        Group3.Text = "参数2：新状态"
+        Group3.Text = "参数3：新状态"
         MainForm.Panel1.Controls.Add(Group3)
         ComboBox2 = New ComboBox
         ComboBox2.Items.Add("使能(ENABLE)")
