@@ -40,4 +40,27 @@ Public Class GenerateTests
     Sub TIM_GetCapture4_AppendsItsCall()
         Assert.Equal("u16 ICAP4value = TIM_GetCapture4(TIM2);//获得TIMx输入捕获4的值\n\n", Generate("TIM_GetCapture4", "TIM2"))
     End Sub
+
+    <Theory>
+    <InlineData("ADC_AnalogWatchdogCmd", "单个规则通道或者注入通道上设置模拟看门狗", "ADC_AnalogWatchdogCmd(ADC1,ADC_AnalogWatchdog_SingleRegOrInjecEnable);//使能或者失能指定单个/全体,规则/注入组通道上的模拟看门狗\n\n")>
+    <InlineData("RCC_APB1PeriphClockCmd", "RCC_APB1Periph_UART4", "RCC_APB1PeriphClockCmd(RCC_APB1Periph_UART4,ENABLE);//使能或者失能APB1外设时钟\n\n")>
+    <InlineData("RCC_APB1PeriphResetCmd", "RCC_APB1Periph_UART5", "RCC_APB1PeriphResetCmd(RCC_APB1Periph_UART5,ENABLE);//强制或者释放低速APB（APB1）外设复位\n\n")>
+    <InlineData("TIM_UpdateRequestConfig", "计数上溢或下溢、置位UG位、从控制模式更新", "TIM_UpdateRequestConfig(TIM1, TIM_UpdateSource_Global);//设置TIMx更新请求源\n\n")>
+    <InlineData("FLASH_ProgramHalfWord", "", "FLASH_Status status = FLASH_COMPLETE;\nstatus = FLASH_ProgramHalfWord(0x08000004, 0x1234);//在指定地址编写半字\n\n")>
+    Sub Generate_WritesTheLibrarysConstantsAndAddresses(name As String, settings As String, expected As String)
+        Assert.Equal(expected, Generate(name, settings))
+    End Sub
+
+    <Fact>
+    Sub I2S_Init_FillsTheLibrarysStructureMembers()
+        Dim code = Generate("I2S_Init")
+        For Each member In {"I2S_DataFormat = I2S_DataFormat_", "I2S_MCLKOutput = I2S_MCLKOutput_", "I2S_AudioFreq = I2S_AudioFreq_", "I2S_CPOL = I2S_CPOL_"}
+            Assert.Contains("\nI2S_InitStructure." & member, code)
+        Next
+    End Sub
+
+    <Fact>
+    Sub CAN_Transmit_HexLengthKeepsThatManyDataRows()
+        Assert.Contains("\nTxMessage.Data[1] = 0x00;//待传输的数据1\n//TxMessage.Data[2] = 0x00;//未使用", Generate("CAN_Transmit", "参数2=0x2"))
+    End Sub
 End Class
