@@ -308,11 +308,10 @@ Module Code_PWR
     Public Sub Creat_PWR_GetFlagStatus()
         ' The declaration and the call are emitted together, so the generated text is two C lines.
         Dim text As String = "FlagStatus Status;" & vbCrLf & "Status = PWR_GetFlagStatus("
-        Dim Seletindex As Integer = ComboBox1.SelectedIndex
 
         ' The cases follow the item order at 266-268. An index outside 0-2 matches no case, so no
         ' flag constant is appended.
-        Select Case Seletindex
+        Select Case ComboBox1.SelectedIndex
             Case 0
                 text = text & "PWR_FLAG_WU);"
             Case 1
