@@ -67,7 +67,7 @@ Partial Module Code_TIM
         ' which is 17 items.
         Dim i As Byte = 1
         Do
-            ComboBox_Name.Items.Add("TIM" & CStr(i))
+            ComboBox_Name.Items.Add("TIM" & i)
             i += 1
         Loop While i <= 17
         ComboBox_Name.Location = New Point(6, 20)
@@ -371,7 +371,7 @@ Partial Module Code_TIM
         ' appended after it, giving seven items.
         Dim i As Byte = 1
         Do
-            ComboBox_Name.Items.Add("TIM" & CStr(i))
+            ComboBox_Name.Items.Add("TIM" & i)
             i += 1
         Loop While i <= 5
         ComboBox_Name.Items.Add("TIM8")
@@ -441,7 +441,7 @@ Partial Module Code_TIM
             ' TIM6 and TIM7 are skipped. The list is TIM1–TIM5 followed by TIM8–TIM17, 15 items in
             ' all.
             If i <> 6 And i <> 7 Then
-                ComboBox_Name.Items.Add("TIM" & CStr(i))
+                ComboBox_Name.Items.Add("TIM" & i)
             End If
 
             i += 1
