@@ -4,13 +4,8 @@ Public Class MainForm
     ''' </summary>
     Dim TextCode_Last As String
 
-    Dim Textlabel899 As New Label
-    Dim Textlabel900 As New Label
-    Dim Textlabel901 As New Label
-    Dim Textlabel902 As New Label
-    Dim Textlabel903 As New Label
-    Dim Textlabel904 As New Label
-    Dim Textlabel905 As New Label
+    Dim WelcomeTitle As New Label
+    Dim WelcomeLine As New Label
     Dim BRATEFEN As Integer
     Private Sub TreeView1_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles TreeView1.AfterSelect
         ' The panel is emptied before every layout, so each handler builds its controls from
@@ -75,77 +70,77 @@ Public Class MainForm
             Call Select_Layout_SDIO(e.Node.Name)
         Else
             If BRATEFEN Then
-                Textlabel899 = New Label
-                Textlabel899.Size = New Point(550, 20)
-                Textlabel899.Text = "欢迎使用艾思科技-STM32库函数代码生成器" & vbCrLf
-                Textlabel899.Location = New Point(200, 10)
-                Panel1.Controls.Add(Textlabel899)
+                WelcomeTitle = New Label
+                WelcomeTitle.Size = New Point(550, 20)
+                WelcomeTitle.Text = "欢迎使用艾思科技-STM32库函数代码生成器" & vbCrLf
+                WelcomeTitle.Location = New Point(200, 10)
+                Panel1.Controls.Add(WelcomeTitle)
 
-                Textlabel900 = New Label
-                Textlabel900.Size = New Point(900, 17)
-                Textlabel900.Text = "    苏州工业园区艾思科技有限公司是一家重点研究 嵌入式微控制器技术解决方案的高科技企"
-                Textlabel900.Location = New Point(15, 30)
-                Panel1.Controls.Add(Textlabel900)
+                WelcomeLine = New Label
+                WelcomeLine.Size = New Point(900, 17)
+                WelcomeLine.Text = "    苏州工业园区艾思科技有限公司是一家重点研究 嵌入式微控制器技术解决方案的高科技企"
+                WelcomeLine.Location = New Point(15, 30)
+                Panel1.Controls.Add(WelcomeLine)
 
-                Textlabel900 = New Label
-                Textlabel900.Size = New Point(900, 17)
-                Textlabel900.Text = "业，成立于2001年，总部位于苏州，在深圳、南京、杭州、成都、西安、长沙等地区均设有分公"
-                Textlabel900.Location = New Point(15, 50)
-                Panel1.Controls.Add(Textlabel900)
+                WelcomeLine = New Label
+                WelcomeLine.Size = New Point(900, 17)
+                WelcomeLine.Text = "业，成立于2001年，总部位于苏州，在深圳、南京、杭州、成都、西安、长沙等地区均设有分公"
+                WelcomeLine.Location = New Point(15, 50)
+                Panel1.Controls.Add(WelcomeLine)
 
-                Textlabel900 = New Label
-                Textlabel900.Size = New Point(900, 17)
-                Textlabel900.Text = "司或代表处。"
-                Textlabel900.Location = New Point(15, 70)
-                Panel1.Controls.Add(Textlabel900)
+                WelcomeLine = New Label
+                WelcomeLine.Size = New Point(900, 17)
+                WelcomeLine.Text = "司或代表处。"
+                WelcomeLine.Location = New Point(15, 70)
+                Panel1.Controls.Add(WelcomeLine)
 
-                Textlabel900 = New Label
-                Textlabel900.Size = New Point(900, 17)
-                Textlabel900.Text = "    公司是全球知名半导体ST、HOLTEK、TONTEK等品牌的授权代理商和增值服务商，可以为客"
-                Textlabel900.Location = New Point(15, 100)
-                Panel1.Controls.Add(Textlabel900)
+                WelcomeLine = New Label
+                WelcomeLine.Size = New Point(900, 17)
+                WelcomeLine.Text = "    公司是全球知名半导体ST、HOLTEK、TONTEK等品牌的授权代理商和增值服务商，可以为客"
+                WelcomeLine.Location = New Point(15, 100)
+                Panel1.Controls.Add(WelcomeLine)
 
-                Textlabel900 = New Label
-                Textlabel900.Size = New Point(900, 17)
-                Textlabel900.Text = "户提供：1.8bit~32bit MCU、LCD\LED\VFD\TFT驱动、NFC方案、E2PROM、HMI、电源管理、"
-                Textlabel900.Location = New Point(15, 120)
-                Panel1.Controls.Add(Textlabel900)
+                WelcomeLine = New Label
+                WelcomeLine.Size = New Point(900, 17)
+                WelcomeLine.Text = "户提供：1.8bit~32bit MCU、LCD\LED\VFD\TFT驱动、NFC方案、E2PROM、HMI、电源管理、"
+                WelcomeLine.Location = New Point(15, 120)
+                Panel1.Controls.Add(WelcomeLine)
 
-                Textlabel900 = New Label
-                Textlabel900.Size = New Point(900, 17)
-                Textlabel900.Text = "触控等一系列标准IC和技术支持。2. 接受客户委托开发案，尤其擅长各类电机控制项目。"
-                Textlabel900.Location = New Point(15, 140)
-                Panel1.Controls.Add(Textlabel900)
-                Textlabel900 = New Label
-                Textlabel900.Size = New Point(900, 17)
-                Textlabel900.Text = "本软件是基于STM32F10x_StdPeriph_Driver V3.5版本编写，方便大家快速配置STM32的外设。"
-                Textlabel900.Location = New Point(15, 170)
-                Panel1.Controls.Add(Textlabel900)
-                Textlabel900 = New Label
-                Textlabel900.Size = New Point(900, 17)
-                Textlabel900.Text = "我司同时提供STM32的使用支持，若大家在在使用STM32的时候需要协助，我司无偿提供支持！"
-                Textlabel900.Location = New Point(15, 190)
-                Panel1.Controls.Add(Textlabel900)
-                Textlabel900 = New Label
-                Textlabel900.Size = New Point(900, 17)
-                Textlabel900.Text = "也欢迎大家到我司采购ST系列MCU或进行方案方面的合作！ ^_^"
-                Textlabel900.Location = New Point(15, 210)
-                Panel1.Controls.Add(Textlabel900)
-                Textlabel900 = New Label
-                Textlabel900.Size = New Point(900, 17)
-                Textlabel900.Text = "以下为我司FAE入口："
-                Textlabel900.Location = New Point(15, 240)
-                Panel1.Controls.Add(Textlabel900)
-                Textlabel900 = New Label
-                Textlabel900.Size = New Point(900, 17)
-                Textlabel900.Text = "1.前端FAE支持（仿真/烧录支持):E_Mail:fae1@vendor.example Tel:000-0000-0001"
-                Textlabel900.Location = New Point(15, 260)
-                Panel1.Controls.Add(Textlabel900)
-                Textlabel900 = New Label
-                Textlabel900.Size = New Point(900, 17)
-                Textlabel900.Text = "2.后端FAE支持（代码/方案合作支持):E_Mail:fae2@vendor.example Tel:000-0000-0002"
-                Textlabel900.Location = New Point(15, 280)
-                Panel1.Controls.Add(Textlabel900)
+                WelcomeLine = New Label
+                WelcomeLine.Size = New Point(900, 17)
+                WelcomeLine.Text = "触控等一系列标准IC和技术支持。2. 接受客户委托开发案，尤其擅长各类电机控制项目。"
+                WelcomeLine.Location = New Point(15, 140)
+                Panel1.Controls.Add(WelcomeLine)
+                WelcomeLine = New Label
+                WelcomeLine.Size = New Point(900, 17)
+                WelcomeLine.Text = "本软件是基于STM32F10x_StdPeriph_Driver V3.5版本编写，方便大家快速配置STM32的外设。"
+                WelcomeLine.Location = New Point(15, 170)
+                Panel1.Controls.Add(WelcomeLine)
+                WelcomeLine = New Label
+                WelcomeLine.Size = New Point(900, 17)
+                WelcomeLine.Text = "我司同时提供STM32的使用支持，若大家在在使用STM32的时候需要协助，我司无偿提供支持！"
+                WelcomeLine.Location = New Point(15, 190)
+                Panel1.Controls.Add(WelcomeLine)
+                WelcomeLine = New Label
+                WelcomeLine.Size = New Point(900, 17)
+                WelcomeLine.Text = "也欢迎大家到我司采购ST系列MCU或进行方案方面的合作！ ^_^"
+                WelcomeLine.Location = New Point(15, 210)
+                Panel1.Controls.Add(WelcomeLine)
+                WelcomeLine = New Label
+                WelcomeLine.Size = New Point(900, 17)
+                WelcomeLine.Text = "以下为我司FAE入口："
+                WelcomeLine.Location = New Point(15, 240)
+                Panel1.Controls.Add(WelcomeLine)
+                WelcomeLine = New Label
+                WelcomeLine.Size = New Point(900, 17)
+                WelcomeLine.Text = "1.前端FAE支持（仿真/烧录支持):E_Mail:fae1@vendor.example Tel:000-0000-0001"
+                WelcomeLine.Location = New Point(15, 260)
+                Panel1.Controls.Add(WelcomeLine)
+                WelcomeLine = New Label
+                WelcomeLine.Size = New Point(900, 17)
+                WelcomeLine.Text = "2.后端FAE支持（代码/方案合作支持):E_Mail:fae2@vendor.example Tel:000-0000-0002"
+                WelcomeLine.Location = New Point(15, 280)
+                Panel1.Controls.Add(WelcomeLine)
 
             End If
 
