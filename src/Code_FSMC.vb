@@ -1394,13 +1394,13 @@ Module Code_FSMC
         Group2.Controls.Add(ComboBox8)
 
         Label9 = New Label
-        Label9.Text = "WaitSignalPolarity:"
+        Label9.Text = "WrapMode:"
         Label9.Location = New Point(6, 143)
         Label9.AutoSize = True
         Group2.Controls.Add(Label9)
         ComboBox9 = New ComboBox
-        ComboBox9.Items.Add("FSMC_WaitSignalPolarity_Low")
-        ComboBox9.Items.Add("FSMC_WaitSignalPolarity_High")
+        ComboBox9.Items.Add("FSMC_WrapMode_Disable")
+        ComboBox9.Items.Add("FSMC_WrapMode_Enable")
         ComboBox9.Location = New Point(130, 140)
         ComboBox9.Size = New Size(170, 20)
         ComboBox9.SelectedIndex = 0
@@ -1428,8 +1428,8 @@ Module Code_FSMC
         Label11.AutoSize = True
         Group2.Controls.Add(Label11)
         ComboBox11 = New ComboBox
-        ComboBox11.Items.Add("FSMC_WaitSignalPolarity_Low")
-        ComboBox11.Items.Add("FSMC_WaitSignalPolarity_High")
+        ComboBox11.Items.Add("FSMC_WaitSignal_Disable")
+        ComboBox11.Items.Add("FSMC_WaitSignal_Enable")
         ComboBox11.Location = New Point(80, 170)
         ComboBox11.Size = New Size(200, 20)
         ComboBox11.SelectedIndex = 0
@@ -1493,8 +1493,9 @@ Module Code_FSMC
         Text = Text & vbCrLf & "FSMC_NORSRAMTimingInitStructure.FSMC_DataLatency = 0x00;"
         Text = Text & vbCrLf & "FSMC_NORSRAMTimingInitStructure.FSMC_AccessMode = FSMC_AccessMode_B;//Can be A,B,C,D"
 
-        ' Field assignments follow ComboBox1 to ComboBox13 in order. Every value is the control's
-        ' Text copied verbatim.
+        ' Field assignments follow ComboBox1 to ComboBox13 in order, except that WrapMode comes
+        ' from ComboBox9 and WaitSignalActive from ComboBox8. Every value is the control's Text
+        ' copied verbatim.
         Text = Text & vbCrLf & "FSMC_NORSRAMInitStructure.FSMC_Bank = "
         Text = Text & ComboBox1.Text & ";"
 
@@ -1517,10 +1518,10 @@ Module Code_FSMC
         Text = Text & ComboBox7.Text & ";"
 
         Text = Text & vbCrLf & "FSMC_NORSRAMInitStructure.FSMC_WrapMode = "
-        Text = Text & ComboBox8.Text & ";"
+        Text = Text & ComboBox9.Text & ";"
 
         Text = Text & vbCrLf & "FSMC_NORSRAMInitStructure.FSMC_WaitSignalActive = "
-        Text = Text & ComboBox9.Text & ";"
+        Text = Text & ComboBox8.Text & ";"
 
         Text = Text & vbCrLf & "FSMC_NORSRAMInitStructure.FSMC_WriteOperation = "
         Text = Text & ComboBox10.Text & ";"

@@ -51,11 +51,13 @@ Public Class GenerateTests
         Assert.Equal(expected, Generate(name, settings))
     End Sub
 
-    <Fact>
-    Sub I2S_Init_FillsTheLibrarysStructureMembers()
-        Dim code = Generate("I2S_Init")
-        For Each member In {"I2S_DataFormat = I2S_DataFormat_", "I2S_MCLKOutput = I2S_MCLKOutput_", "I2S_AudioFreq = I2S_AudioFreq_", "I2S_CPOL = I2S_CPOL_"}
-            Assert.Contains("\nI2S_InitStructure." & member, code)
+    <Theory>
+    <InlineData("I2S_Init", "I2S_InitStructure.", "I2S_DataFormat I2S_MCLKOutput I2S_AudioFreq I2S_CPOL")>
+    <InlineData("FSMC_NORSRAMInit", "FSMC_NORSRAMInitStructure.", "FSMC_WaitSignalPolarity FSMC_WrapMode FSMC_WaitSignalActive FSMC_WaitSignal")>
+    Sub Init_FillsTheLibrarysStructureMembers(name As String, struct As String, members As String)
+        Dim code = Generate(name)
+        For Each member In members.Split(" "c)
+            Assert.Contains("\n" & struct & member & " = " & member & "_", code)
         Next
     End Sub
 
